@@ -30,17 +30,17 @@ Public Class OBJHeader
     Public Sub ReGenerate()
         ' The page declares each global colour as a CSS custom property of the same name.
         Dim color1 As String = "var(--" & m_BackgroundColor1 & ")"
-        Dim color2 As String = "var(--" & m_BackgroundColor2 & ")"
+        Dim stops As String = color1 & ", var(--" & m_BackgroundColor2 & "))"
         Dim background As String
         Select Case m_GradientStyle
             Case 1
-                background = "linear-gradient(to bottom, " & color1 & ", " & color2 & ")"
+                background = "linear-gradient(to bottom, " & stops
             Case 2
-                background = "linear-gradient(to right, " & color1 & ", " & color2 & ")"
+                background = "linear-gradient(to right, " & stops
             Case 3
-                background = "linear-gradient(to bottom right, " & color1 & ", " & color2 & ")"
+                background = "linear-gradient(to bottom right, " & stops
             Case 4
-                background = "radial-gradient(" & color1 & ", " & color2 & ")"
+                background = "radial-gradient(" & stops
             Case Else
                 background = color1
         End Select

@@ -109,7 +109,7 @@ Public Class TabHeader
 
     End Sub
 
-    Private Sub UcLibBodyGradientColor1_SettingChanged() Handles UcLibBackgroundColor1.SettingChanged
+    Private Sub UcLibBackgroundColor1_SettingChanged() Handles UcLibBackgroundColor1.SettingChanged
 
         If (Not (m_blnInitDone)) Then
             Exit Sub
@@ -120,7 +120,7 @@ Public Class TabHeader
         m_kernel.ReflectPropertyChange(m_objwrp.objectname)
 
     End Sub
-    Private Sub UcLibBodyGradientColor2_SettingChanged() Handles UcLibBackgroundColor2.SettingChanged
+    Private Sub UcLibBackgroundColor2_SettingChanged() Handles UcLibBackgroundColor2.SettingChanged
 
         If (Not (m_blnInitDone)) Then
             Exit Sub
@@ -144,7 +144,7 @@ Public Class TabHeader
 
     End Sub
 
-    Private Sub chkHasOwnHeight_CheckedChanged(sender As Object, e As EventArgs) Handles chkOverlap.CheckedChanged
+    Private Sub chkOverlap_CheckedChanged(sender As Object, e As EventArgs) Handles chkOverlap.CheckedChanged
 
         If (Not (m_blnInitDone)) Then
             Exit Sub

@@ -28,9 +28,8 @@ Public Class HeaderPropertyClass
             AutoHeight = m_object.autoheight
         End Get
         Set(ByVal value As Boolean)
-            Dim s As String = m_object.objectname
             ' The undo step records the current value before it is overwritten.
-            m_kernel.PushUndoPropertyBoolean(s, "autoheight", m_object.autoheight, True)
+            m_kernel.PushUndoPropertyBoolean(m_object.objectname, "autoheight", m_object.autoheight, True)
             Try
                 m_object.autoheight = value
                 ' Changing auto height alters the header size, so floating boxes are placed again.
@@ -53,8 +52,7 @@ Public Class HeaderPropertyClass
             MinHeight = CStr(m_object.min_height)
         End Get
         Set(ByVal value As String)
-            Dim s As String = m_object.objectname
-            m_kernel.PushUndoPropertyLong(s, "min_height", m_object.min_height, True)
+            m_kernel.PushUndoPropertyLong(m_object.objectname, "min_height", m_object.min_height, True)
             Try
                 ' A non-numeric or out-of-range string makes CInt throw. The catch then leaves
                 ' min_height unchanged.

@@ -35,7 +35,7 @@ Public Class TabHeader
         InitializeComponent()
 
         ' Add any initialization after the InitializeComponent() call.
-        LMInitControls((Me.Controls))
+        LMInitControls(Me.Controls)
       
     End Sub
     ''' <summary>
@@ -116,7 +116,7 @@ Public Class TabHeader
         End If
         ' Undo is pushed before the field changes so the step captures the previous colour.
         m_kernel.PushUndoModifyObject(m_objwrp, False)
-        m_Header.m_BackgroundColor1 = (UcLibBackgroundColor1.Couleur)
+        m_Header.m_BackgroundColor1 = UcLibBackgroundColor1.Couleur
         m_kernel.ReflectPropertyChange(m_objwrp.objectname)
 
     End Sub
@@ -126,7 +126,7 @@ Public Class TabHeader
             Exit Sub
         End If
         m_kernel.PushUndoModifyObject(m_objwrp, False)
-        m_Header.m_BackgroundColor2 = (UcLibBackgroundColor2.Couleur)
+        m_Header.m_BackgroundColor2 = UcLibBackgroundColor2.Couleur
         m_kernel.ReflectPropertyChange(m_objwrp.objectname)
 
     End Sub
